@@ -1,0 +1,143 @@
+-- Schema of the retail master database that H5034MT reads and writes (PostgreSQL), with the
+-- messages the program asks for. Codes are per company (kaisya); products, stock and set items
+-- are per store (tenpo).
+CREATE TABLE tenpo (kaisya integer NOT NULL, cd integer NOT NULL, nm varchar(40) NOT NULL, PRIMARY KEY (kaisya, cd));
+CREATE TABLE tanto (kaisya integer NOT NULL, cd bigint NOT NULL, nm varchar(40) NOT NULL,
+    password integer NOT NULL DEFAULT 0, level integer NOT NULL DEFAULT 1, PRIMARY KEY (kaisya, cd));
+CREATE TABLE class (kaisya integer NOT NULL, cd integer NOT NULL, nm varchar(40) NOT NULL, PRIMARY KEY (kaisya, cd));
+CREATE TABLE maker (kaisya integer NOT NULL, cd integer NOT NULL, nm varchar(40) NOT NULL, PRIMARY KEY (kaisya, cd));
+CREATE TABLE siire (kaisya integer NOT NULL, cd integer NOT NULL, nm varchar(40) NOT NULL, PRIMARY KEY (kaisya, cd));
+CREATE TABLE mixmt (kaisya integer NOT NULL, tenpo integer NOT NULL, cd integer NOT NULL, nm varchar(40) NOT NULL, PRIMARY KEY (kaisya, tenpo, cd));
+-- Tax rates are percents (10 means 10%); ritu2 applies from zdate (yyyymmdd, 0 for never).
+-- hasu is the rounding kind: 0 truncate, 1 round half up, 2 round up.
+CREATE TABLE taxmf (kaisya integer NOT NULL, cd integer NOT NULL, ritu1 numeric(5,2) NOT NULL, ritu2 numeric(5,2) NOT NULL,
+    zdate integer NOT NULL DEFAULT 0, hasu integer NOT NULL DEFAULT 0, PRIMARY KEY (kaisya, cd));
+CREATE TABLE bumon (kaisya integer NOT NULL, cd integer NOT NULL, nm varchar(40) NOT NULL, taxno integer NOT NULL, PRIMARY KEY (kaisya, cd));
+-- Other names: main is the kind (3 season, 6 size, 8 colour, 18 unit, 21 liquor grade, 99 item-number kind,
+-- 999 settings: 301 price gap limit in value1, 442 price change on in value1, 246 picture folder in nm2).
+CREATE TABLE sname (kaisya integer NOT NULL, main integer NOT NULL, sub bigint NOT NULL, nm varchar(40) NOT NULL DEFAULT '',
+    nm2 varchar(200) NOT NULL DEFAULT '', value1 numeric(13,2) NOT NULL DEFAULT 0, PRIMARY KEY (kaisya, main, sub));
+CREATE TABLE syohn (
+    kaisya integer NOT NULL DEFAULT 0,
+    tenpo integer NOT NULL DEFAULT 0,
+    cd bigint NOT NULL DEFAULT 0,
+    setdate integer NOT NULL DEFAULT 0,
+    udate integer NOT NULL DEFAULT 0,
+    deldate integer NOT NULL DEFAULT 0,
+    scd bigint NOT NULL DEFAULT 0,
+    nm varchar(200) NOT NULL DEFAULT '',
+    kana varchar(200) NOT NULL DEFAULT '',
+    kikaku varchar(200) NOT NULL DEFAULT '',
+    class integer NOT NULL DEFAULT 0,
+    bumon integer NOT NULL DEFAULT 0,
+    maker integer NOT NULL DEFAULT 0,
+    teika numeric(13,2) NOT NULL DEFAULT 0,
+    idkin numeric(13,2) NOT NULL DEFAULT 0,
+    uritax integer NOT NULL DEFAULT 0,
+    sirtax integer NOT NULL DEFAULT 0,
+    itak integer NOT NULL DEFAULT 0,
+    setkub integer NOT NULL DEFAULT 0,
+    mix integer NOT NULL DEFAULT 0,
+    tanaban integer NOT NULL DEFAULT 0,
+    syukyu integer NOT NULL DEFAULT 0,
+    dosuu numeric(13,2) NOT NULL DEFAULT 0,
+    youryou numeric(13,2) NOT NULL DEFAULT 0,
+    irisuu numeric(13,2) NOT NULL DEFAULT 0,
+    tani integer NOT NULL DEFAULT 0,
+    tanto bigint NOT NULL DEFAULT 0,
+    repot integer NOT NULL DEFAULT 0,
+    siire integer NOT NULL DEFAULT 0,
+    ukins numeric(13,2) NOT NULL DEFAULT 0,
+    ukin numeric(13,2) NOT NULL DEFAULT 0,
+    dkins numeric(13,2) NOT NULL DEFAULT 0,
+    dkin numeric(13,2) NOT NULL DEFAULT 0,
+    tukins numeric(13,2) NOT NULL DEFAULT 0,
+    tukin numeric(13,2) NOT NULL DEFAULT 0,
+    tdkins numeric(13,2) NOT NULL DEFAULT 0,
+    tdkin numeric(13,2) NOT NULL DEFAULT 0,
+    siire1 integer NOT NULL DEFAULT 0,
+    ukins1 numeric(13,2) NOT NULL DEFAULT 0,
+    ukin1 numeric(13,2) NOT NULL DEFAULT 0,
+    dkins1 numeric(13,2) NOT NULL DEFAULT 0,
+    dkin1 numeric(13,2) NOT NULL DEFAULT 0,
+    siire2 integer NOT NULL DEFAULT 0,
+    ukins2 numeric(13,2) NOT NULL DEFAULT 0,
+    ukin2 numeric(13,2) NOT NULL DEFAULT 0,
+    dkins2 numeric(13,2) NOT NULL DEFAULT 0,
+    dkin2 numeric(13,2) NOT NULL DEFAULT 0,
+    hinban varchar(200) NOT NULL DEFAULT '',
+    color varchar(200) NOT NULL DEFAULT '',
+    ssize varchar(200) NOT NULL DEFAULT '',
+    colono integer NOT NULL DEFAULT 0,
+    sizeno integer NOT NULL DEFAULT 0,
+    kisetu integer NOT NULL DEFAULT 0,
+    genka integer NOT NULL DEFAULT 0,
+    pres integer NOT NULL DEFAULT 0,
+    nkubn1 integer NOT NULL DEFAULT 0,
+    nkubn2 integer NOT NULL DEFAULT 0,
+    pbaisu integer NOT NULL DEFAULT 0,
+    kikakcd1 integer NOT NULL DEFAULT 0,
+    kikakcd2 integer NOT NULL DEFAULT 0,
+    kikakcd3 integer NOT NULL DEFAULT 0,
+    kikakcd4 integer NOT NULL DEFAULT 0,
+    kikakcd5 integer NOT NULL DEFAULT 0,
+    kikakcd6 integer NOT NULL DEFAULT 0,
+    kukin1 numeric(13,2) NOT NULL DEFAULT 0,
+    kukin2 numeric(13,2) NOT NULL DEFAULT 0,
+    kukin3 numeric(13,2) NOT NULL DEFAULT 0,
+    hinkubn1 integer NOT NULL DEFAULT 0,
+    hinkubn2 integer NOT NULL DEFAULT 0,
+    open1 varchar(200) NOT NULL DEFAULT '',
+    ssdate integer NOT NULL DEFAULT 0,
+    esdate integer NOT NULL DEFAULT 0,
+    kinkyu integer NOT NULL DEFAULT 0,
+    kdate integer NOT NULL DEFAULT 0,
+    hukin1 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin2 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin3 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin4 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin5 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin6 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin7 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin8 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin9 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin10 numeric(13,2) NOT NULL DEFAULT 0,
+    hukin1s numeric(13,2) NOT NULL DEFAULT 0,
+    hukin2s numeric(13,2) NOT NULL DEFAULT 0,
+    hukin3s numeric(13,2) NOT NULL DEFAULT 0,
+    hukin4s numeric(13,2) NOT NULL DEFAULT 0,
+    hukin5s numeric(13,2) NOT NULL DEFAULT 0,
+    hukin6s numeric(13,2) NOT NULL DEFAULT 0,
+    hukin7s numeric(13,2) NOT NULL DEFAULT 0,
+    hukin8s numeric(13,2) NOT NULL DEFAULT 0,
+    hukin9s numeric(13,2) NOT NULL DEFAULT 0,
+    hukin10s numeric(13,2) NOT NULL DEFAULT 0,
+    htdate integer NOT NULL DEFAULT 0,
+    smdate integer NOT NULL DEFAULT 0,
+    memo varchar(200) NOT NULL DEFAULT '',
+    gazou varchar(200) NOT NULL DEFAULT '',
+    nbritu integer NOT NULL DEFAULT 0,
+    hminsuu integer NOT NULL DEFAULT 0,
+    hmaxsuu integer NOT NULL DEFAULT 0,
+    PRIMARY KEY (kaisya, tenpo, cd));
+CREATE TABLE syohn_h (kaisya integer NOT NULL, tenpo integer NOT NULL, cd bigint NOT NULL, hkubn integer NOT NULL DEFAULT 0,
+    haten integer NOT NULL DEFAULT 0, halot numeric(9,2) NOT NULL DEFAULT 0, tzaiko numeric(9,2) NOT NULL DEFAULT 0,
+    hatdate integer NOT NULL DEFAULT 0, zhadate integer NOT NULL DEFAULT 0, PRIMARY KEY (kaisya, tenpo, cd));
+CREATE TABLE setmf (kaisya integer NOT NULL, tenpo integer NOT NULL, cd bigint NOT NULL, gyo integer NOT NULL, jan bigint NOT NULL,
+    kosu numeric(9,2) NOT NULL, dkins numeric(13,2) NOT NULL, ukins numeric(13,2) NOT NULL, PRIMARY KEY (kaisya, tenpo, cd, gyo));
+CREATE TABLE eoscd (kaisya integer NOT NULL, tenpo integer NOT NULL, jan bigint NOT NULL, siire integer NOT NULL, eoscd bigint NOT NULL,
+    PRIMARY KEY (kaisya, tenpo, jan, siire));
+CREATE TABLE zaiko (kaisya integer NOT NULL, tenpo integer NOT NULL, cd bigint NOT NULL, zkosu numeric(11,2) NOT NULL, PRIMARY KEY (kaisya, tenpo, cd));
+-- Change history (mode 2 change, 4 delete) and the products to send to the registers.
+CREATE TABLE syohn_rireki (kaisya integer NOT NULL, tenpo integer NOT NULL, cd bigint NOT NULL, mode integer NOT NULL,
+    hdate integer NOT NULL, htime integer NOT NULL, tnmtno integer NOT NULL, pgmid varchar(20) NOT NULL, tanto bigint NOT NULL,
+    ukins numeric(13,2) NOT NULL, ukin numeric(13,2) NOT NULL, deldate integer NOT NULL);
+CREATE TABLE sousin (kaisya integer NOT NULL, tenpo integer NOT NULL, cd bigint NOT NULL, kubun integer NOT NULL,
+    sdate integer NOT NULL, stime integer NOT NULL);
+CREATE TABLE msgmf (no integer PRIMARY KEY, msg varchar(200) NOT NULL);
+INSERT INTO msgmf VALUES
+    (82, '　を変更登録しました。'),
+    (89, '　を変更登録できませんでした。'),
+    (90, '画面定義ファイルを読み込めませんでした。'),
+    (103, '店舗'),
+    (110, '　商品');
