@@ -367,8 +367,8 @@ Partial Public Class mFrmH5034MT
 
         ' The unit values are read back from the label text, so they carry its display rounding:
         ' price to whole units, cost to two decimals.
-        dec単位売価 = CDec(lbl商品売価.Text)
-        dec単位原価 = CDec(lbl商品原価.Text)
+        dec単位売価 = CDec(lbl商品売価.Text.TrimStart("\"c))
+        dec単位原価 = CDec(lbl商品原価.Text.TrimStart("\"c))
         txt数量計.Text = "0"
         txt原価計.Text = "0"
         txt売価計.Text = "0"

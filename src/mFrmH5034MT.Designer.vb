@@ -629,7 +629,7 @@ Partial Class mFrmH5034MT
         '
         Me.lblTAXOn.Location = New System.Drawing.Point(0, 0)
         Me.lblTAXOn.Name = "lblTAXOn"
-        Me.lblTAXOn.Size = New System.Drawing.Size(100, 16)
+        Me.lblTAXOn.Size = New System.Drawing.Size(100, 20)
         Me.lblTAXOn.Text = "税込"
         Me.lblTAXOn.Visible = False
         '
@@ -637,7 +637,7 @@ Partial Class mFrmH5034MT
         '
         Me.lblTaxOFF.Location = New System.Drawing.Point(0, 0)
         Me.lblTaxOFF.Name = "lblTaxOFF"
-        Me.lblTaxOFF.Size = New System.Drawing.Size(100, 16)
+        Me.lblTaxOFF.Size = New System.Drawing.Size(100, 20)
         Me.lblTaxOFF.Text = "税抜"
         Me.lblTaxOFF.Visible = False
         '
@@ -680,7 +680,7 @@ Partial Class mFrmH5034MT
         '
         Me.lblCopyTenpo.Location = New System.Drawing.Point(800, 24)
         Me.lblCopyTenpo.Name = "lblCopyTenpo"
-        Me.lblCopyTenpo.Size = New System.Drawing.Size(200, 16)
+        Me.lblCopyTenpo.Size = New System.Drawing.Size(200, 20)
         '
         'lbl削除日
         '
@@ -701,7 +701,7 @@ Partial Class mFrmH5034MT
         '
         Me.lbl商品コメント.Location = New System.Drawing.Point(800, 278)
         Me.lbl商品コメント.Name = "lbl商品コメント"
-        Me.lbl商品コメント.Size = New System.Drawing.Size(190, 16)
+        Me.lbl商品コメント.Size = New System.Drawing.Size(190, 20)
         '
         'lbl商品
         '
@@ -1313,7 +1313,7 @@ Partial Class mFrmH5034MT
         '
         Me.lblMemo1.Location = New System.Drawing.Point(10, 410)
         Me.lblMemo1.Name = "lblMemo1"
-        Me.lblMemo1.Size = New System.Drawing.Size(760, 16)
+        Me.lblMemo1.Size = New System.Drawing.Size(760, 20)
         '
         'txt数量計
         '
@@ -1341,14 +1341,14 @@ Partial Class mFrmH5034MT
         '
         Me.Label2.Location = New System.Drawing.Point(380, 346)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(95, 16)
+        Me.Label2.Size = New System.Drawing.Size(95, 20)
         Me.Label2.Text = "商品単価"
         '
         'Label3
         '
         Me.Label3.Location = New System.Drawing.Point(380, 372)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(95, 16)
+        Me.Label3.Size = New System.Drawing.Size(95, 20)
         Me.Label3.Text = "差額"
         '
         'txt売価計
@@ -1367,7 +1367,7 @@ Partial Class mFrmH5034MT
         '
         Me.Label4.Location = New System.Drawing.Point(380, 320)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(95, 16)
+        Me.Label4.Size = New System.Drawing.Size(95, 20)
         Me.Label4.Text = "合計"
         '
         'lbl商品売価
@@ -1402,13 +1402,13 @@ Partial Class mFrmH5034MT
         '
         Me.lbl部門名セット物.Location = New System.Drawing.Point(420, 12)
         Me.lbl部門名セット物.Name = "lbl部門名セット物"
-        Me.lbl部門名セット物.Size = New System.Drawing.Size(80, 16)
+        Me.lbl部門名セット物.Size = New System.Drawing.Size(80, 20)
         '
         'lbl商品名セット物
         '
         Me.lbl商品名セット物.Location = New System.Drawing.Point(10, 12)
         Me.lbl商品名セット物.Name = "lbl商品名セット物"
-        Me.lbl商品名セット物.Size = New System.Drawing.Size(80, 16)
+        Me.lbl商品名セット物.Size = New System.Drawing.Size(80, 20)
         '
         'tabその他
         '

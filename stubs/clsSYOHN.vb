@@ -143,7 +143,7 @@ Namespace clsSYOHN
 
         ''' <summary>Reads the product whose key is in mudtSYOHN(0), with its stock in that store.</summary>
         Public Function fnc商品_get() As Boolean
-            Dim objData As Object = mudtSYOHN(0)
+            Dim objData As ValueType = mudtSYOHN(0)     ' not Object: VB would set the fields on a copy
             Dim drw As DataRow = fncRow("SELECT s.*, COALESCE(z.zkosu, 0) AS zkosu FROM syohn s LEFT JOIN zaiko z ON z.kaisya = s.kaisya AND z.tenpo = s.tenpo AND z.cd = s.cd " &
                                         "WHERE s.kaisya = @p0 AND s.tenpo = @p1 AND s.cd = @p2", mudtSYOHN(0).mintKAISYA, mudtSYOHN(0).mintTENPO, mudtSYOHN(0).mlngCD)
             If drw Is Nothing Then Return False
