@@ -402,7 +402,7 @@ Partial Public Class mFrmH5034MT
         End If
     End Sub
 
-    Private Sub PicImage_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PicImage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicImage.Click
         ' The zoom form opens only after sub商品画像表示 has set mblnImage_Get.
         If mblnImage_Get = False Then
             Exit Sub
