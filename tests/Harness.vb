@@ -14,13 +14,14 @@ Public Module Harness
     Public ReadOnly Dir As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly SettingsFile As String = Path.Combine(Dir, "INI", "初期設定.xml")
     Public ReadOnly DefinitionFile As String = Path.Combine(Dir, "INI", "H5034MT_商品閲覧.xml")
-    Private ReadOnly mstrSettings As String = File.ReadAllText(SettingsFile)
-    Private ReadOnly mbytDefinition As Byte() = File.ReadAllBytes(DefinitionFile)
+    Private ReadOnly mstrSettings As String = File.ReadAllText(Path.Combine(Dir, "shipped", "初期設定.xml"))
+    Private ReadOnly mbytDefinition As Byte() = File.ReadAllBytes(Path.Combine(Dir, "shipped", "H5034MT_商品閲覧.xml"))
 
     Public Frm As Form
     ''' <summary>Text of every message box shown, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly mqueAnswers As New Queue(Of Action(Of Form))
+    Private ReadOnly mqueLater As New Queue(Of Action)
     Private ReadOnly mlstSeen As New List(Of Form)
     Private WithEvents mtmrDialogs As New Timer With {.Interval = 50}
     Private ReadOnly mmthWndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -43,6 +44,7 @@ Public Module Harness
         File.WriteAllBytes(DefinitionFile, mbytDefinition)
         Messages.Clear()
         mqueAnswers.Clear()
+        mqueLater.Clear()
     End Sub
 
     Public Sub Sql(ByVal strSQL As String)
@@ -95,6 +97,11 @@ Public Module Harness
         mqueAnswers.Enqueue(actAnswer)
     End Sub
 
+    ''' <summary>Runs once every queued answer is used, while a dialog is still open.</summary>
+    Public Sub Later(ByVal act As Action)
+        mqueLater.Enqueue(act)
+    End Sub
+
     ''' <summary>The next message box is answered with this button.</summary>
     Public Sub Answer(ByVal enmResult As DialogResult)
         Answer(Sub(f) f.DialogResult = enmResult)
@@ -111,7 +118,9 @@ Public Module Harness
             Else
                 f.DialogResult = DialogResult.Cancel
             End If
+            Exit Sub
         Next
+        If mqueAnswers.Count = 0 AndAlso mqueLater.Count > 0 AndAlso Application.OpenForms.Count > 1 Then mqueLater.Dequeue()()
     End Sub
 
     ''' <summary>The control of that name on the screen (or in the open dialog f).</summary>
@@ -171,6 +180,7 @@ Public Module Harness
 
     ''' <summary>Types a store and a product code and looks the product up as a user does.</summary>
     Public Sub LookUp(ByVal strTenpo As String, ByVal strCd As String)
+        Ctl(Of Control)("txt店舗").Focus()
         Type(strTenpo)
         Press(Keys.Tab)
         Type(strCd)
