@@ -1588,6 +1588,7 @@ Partial Class mFrmH5034MT
         '
         Me.lbl原価.Name = "lbl原価"
         Me.lbl原価.AutoSize = True
+        Me.lbl原価.Text = "原価"
         '
         'lbl品番区分名２
         '

@@ -13,7 +13,7 @@ INSERT INTO sname (kaisya, main, sub, nm, nm2, value1) VALUES
     (1, 3, 1, '春', '', 0), (1, 3, 2, '夏', '', 0), (1, 6, 1, 'S', '', 0), (1, 6, 2, 'M', '', 0),
     (1, 8, 1, '赤', '', 0), (1, 8, 2, '青', '', 0), (1, 18, 1, '個', '', 0), (1, 18, 2, '本', '', 0),
     (1, 21, 1, 'ビール', '', 0), (1, 21, 2, '発泡酒', '', 0), (1, 99, 1, '定番', '', 0), (1, 99, 2, '季節', '', 0),
-    (1, 999, 301, '売価差額チェック', '', 10), (1, 999, 442, '売価変更', '', 1), (1, 999, 246, '画像フォルダ', 'IMAGE', 0);
+    (1, 999, 301, '売価差額チェック', '', 10), (1, 999, 442, '売価変更', '', 1), (1, 999, 246, '画像フォルダ', '/srv/h5034mt/IMAGE', 0);
 INSERT INTO syohn (kaisya, tenpo, cd, setdate, udate, scd, nm, kana, kikaku, class, bumon, maker, teika, idkin, uritax, sirtax, mix, tanaban,
                    syukyu, dosuu, youryou, irisuu, tani, tanto, repot, siire, ukins, ukin, dkins, dkin, tukins, tukin, tdkins, tdkin,
                    siire1, ukins1, ukin1, dkins1, dkin1, siire2, ukins2, ukin2, dkins2, dkin2, hinban, color, ssize, colono, sizeno, kisetu,
