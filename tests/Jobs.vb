@@ -207,18 +207,24 @@ Public Class Jobs
     <Test>
     Public Sub F17_AsksTheSupervisorPasswordAndRefusesAWrongOne()
         Start()
-        Dim frmSettings As Form = Nothing
-        Answer(Sub(f) frmSettings = f)
-        Answer(Sub(f)
-                   Type("1234", f)
-                   Press(Keys.Enter, f)
-               End Sub)
+        Dim frmSettings As Form() = AnswerSettings("1234")
         Answer(DialogResult.OK)
         PressShifted(Keys.F5)
-        Assert.That(frmSettings.GetType().Name, [Is].EqualTo("frmH5034MT_設定"))
+        Assert.That(frmSettings(0).GetType().Name, [Is].EqualTo("frmH5034MT_設定"))
         Assert.That(Messages, [Is].EqualTo({"パスワードが違います。処理を終了します。"}))
-        Assert.That(frmSettings.Visible, [Is].False)
+        Assert.That(frmSettings(0).Visible, [Is].False)
     End Sub
+
+    ''' <summary>The settings screen (in the array once it opens) gets strPassword typed into its password dialog.</summary>
+    Friend Shared Function AnswerSettings(ByVal strPassword As String) As Form()
+        Dim frmSettings(0) As Form
+        Answer(Sub(f) frmSettings(0) = f)
+        Answer(Sub(f)
+                   Type(strPassword, f)
+                   Press(Keys.Enter, f)
+               End Sub)
+        Return frmSettings
+    End Function
 
     <Test>
     Public Sub F1_ClosesAndWritesTheStaffBackToTheSettings()

@@ -197,20 +197,15 @@ Public Class Rules
     <Test>
     Public Sub F17_KeepsTheSettingsScreenForTheSupervisorPassword()
         Start()
-        Dim frmSettings As Form = Nothing
-        Answer(Sub(f) frmSettings = f)
-        Answer(Sub(f)
-                   Type("9999", f)
-                   Press(Keys.Enter, f)
-               End Sub)
+        Dim frmSettings As Form() = Jobs.AnswerSettings("9999")
         Dim blnKept As Boolean
         Later(Sub()
-                  blnKept = frmSettings.Visible
-                  Press(Keys.F1, frmSettings)
+                  blnKept = frmSettings(0).Visible
+                  Press(Keys.F1, frmSettings(0))
               End Sub)
         PressShifted(Keys.F5)
         Assert.That(blnKept, [Is].True)
-        Assert.That(frmSettings.Visible, [Is].False)
+        Assert.That(frmSettings(0).Visible, [Is].False)
         Assert.That(Messages, [Is].Empty)
     End Sub
 
