@@ -187,3 +187,17 @@ Public Module Harness
         Press(Keys.Enter)
     End Sub
 End Module
+
+''' <summary>Each test starts from fresh rows and the shipped settings, and ends with every window closed.</summary>
+<Apartment(Threading.ApartmentState.STA)>
+Public MustInherit Class ProgramTests
+    <SetUp>
+    Public Sub SetUp()
+        Reset()
+    End Sub
+
+    <TearDown>
+    Public Sub TearDown()
+        Finish()
+    End Sub
+End Class

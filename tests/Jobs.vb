@@ -1,18 +1,9 @@
 Imports System.IO
 
 ''' <summary>One test for each job the program offers, driven from its start as a user drives it.</summary>
-<TestFixture, Apartment(Threading.ApartmentState.STA)>
+<TestFixture>
 Public Class Jobs
-
-    <SetUp>
-    Public Sub SetUp()
-        Reset()
-    End Sub
-
-    <TearDown>
-    Public Sub TearDown()
-        Finish()
-    End Sub
+    Inherits ProgramTests
 
     Private Shared Function Texts(ByVal strName As String) As String
         Return String.Join("|", Ctl(Of Control)(strName).Controls.Cast(Of Control).Select(Function(c) c.Text))

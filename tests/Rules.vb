@@ -1,18 +1,9 @@
 Imports System.IO
 
 ''' <summary>The rules, branches and error paths that the jobs rest on.</summary>
-<TestFixture, Apartment(Threading.ApartmentState.STA)>
+<TestFixture>
 Public Class Rules
-
-    <SetUp>
-    Public Sub SetUp()
-        Reset()
-    End Sub
-
-    <TearDown>
-    Public Sub TearDown()
-        Finish()
-    End Sub
+    Inherits ProgramTests
 
     Private Shared Sub EnterStore(ByVal strTenpo As String)
         Ctl(Of Control)("txt店舗").Text = ""
