@@ -5,7 +5,7 @@ Imports Npgsql
 Namespace Oracle.DataAccess.Client
 
     Public Class OracleConnection
-        Friend ReadOnly Connection As NpgsqlConnection
+        Private ReadOnly Connection As NpgsqlConnection
 
         Public Sub New(ByVal strConnection As String)
             Connection = New NpgsqlConnection(strConnection)

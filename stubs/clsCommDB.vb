@@ -7,8 +7,6 @@ Imports Oracle.DataAccess.Client
 Namespace clsCommDB
 
     Public Class mclsCommDB
-        Private Const C_初期設定 As String = "INI\初期設定.xml"
-
         Public Structure XmlData
             Dim Xml会社 As String
             Dim Xml店舗 As String
@@ -53,7 +51,7 @@ Namespace clsCommDB
 
         Private ReadOnly Property 初期設定_File As String
             Get
-                Return Path.Combine(mstrPATH, C_初期設定)
+                Return Path.Combine(mstrPATH, "INI", "初期設定.xml")
             End Get
         End Property
 
