@@ -5,8 +5,8 @@ Partial Public Class mFrmH5034MT
     Inherits System.Windows.Forms.Form
 
     Private Sub mFrmH5034MT_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Any exception in these steps is swallowed and the form stays open with setup only partly
-        ' done.
+        ' Any exception in these steps is shown and the form closes through F1, as when the start
+        ' fails.
         Try
             gstrVER = "Ver " & ProductVersion
             Me.ControlBox = False
@@ -16,15 +16,17 @@ Partial Public Class mFrmH5034MT
             gstrAPL_PATH = Application.StartupPath
             gobjCommDB.mstrPATH = gstrAPL_PATH
 
-            ' Exit Try skips every later step here, including connection assignment, tab removal
-            ' and handler wiring.
+            ' The form closes through F1, and Exit Try skips every later step here, including connection
+            ' assignment, tab removal and handler wiring.
             If (Not gobjCommDB.pfc共通開始(Nothing)) Then
                 MessageBox.Show("プログラム開始できませんでした。強制終了します。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Call CntFP_cntFkey_Down(1)  '終了
                 Exit Try
             End If
 
             If (Not gobjCommDB.pfcDBOpen()) Then
                 MessageBox.Show("データベースに接続できませんでした。強制終了します。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Call CntFP_cntFkey_Down(1)  '終了
                 Exit Try
             End If
 
@@ -398,7 +400,8 @@ Partial Public Class mFrmH5034MT
 
 
         Catch ex As Exception
-
+            MessageBox.Show("プログラム開始できませんでした。強制終了します。" & vbNewLine & ex.Message, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Call CntFP_cntFkey_Down(1)  '終了
         End Try
 
     End Sub
@@ -558,7 +561,11 @@ Partial Public Class mFrmH5034MT
             End If
 
         Catch ex As Exception
-
+            ' A form that its load has already closed has nothing left to report.
+            If Not Me.IsDisposed Then
+                MessageBox.Show("プログラム開始できませんでした。強制終了します。" & vbNewLine & ex.Message, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Call CntFP_cntFkey_Down(1)  '終了
+            End If
         End Try
 
     End Sub

@@ -460,7 +460,7 @@ Partial Public Class mFrmH5034MT
                     tabセット物.BackColor = gcolB新規
                     tabその他.BackColor = gcolB新規
                     Tab顧客売価.BackColor = gcolB新規
-                    lbl処理区分.ForeColor = gcolF変更
+                    lbl処理区分.ForeColor = gcolF新規
                     lbl処理区分.Text = gstr新規処理
 
                 Case 2  '変更モード
@@ -539,6 +539,7 @@ Partial Public Class mFrmH5034MT
             mblnChk_Cancel = False
             txt商品.Focus()
         Catch ex As Exception
+            e.Cancel = True
         End Try
     End Sub
 

@@ -82,6 +82,7 @@ Partial Public Class mFrmH5034MT
                     End If
 
                     .ShowDialog()
+                    .Dispose()
                     If .mblnOutFlag = True Then
 
                         ' With no store given, the store box and name are taken from the selected
@@ -162,6 +163,7 @@ Partial Public Class mFrmH5034MT
                     End If
 
                     .ShowDialog()
+                    .Dispose()
                     ' The form is repainted after the lookup dialog closes.
                     Call Me.Refresh()
 
@@ -373,6 +375,7 @@ Partial Public Class mFrmH5034MT
             ' The placeholder image leaves this flag False, so PicImage_Click does not open it in
             ' the zoom form.
             mblnImage_Get = False
+            PicImage.Visible = False
 
             'メーカー出荷品の可能性がある場合、その商品画像を表示
             If lngMaker <> 0 Then
@@ -380,17 +383,17 @@ Partial Public Class mFrmH5034MT
                     mblnImage_Get = False
                     PicImage.Visible = True
                     If System.IO.File.Exists(strImage1) Then   '画像が存在していれば・・
-                        Dim fsKokyaku1 As New IO.FileStream(strImage1, IO.FileMode.Open, IO.FileAccess.Read)
+                        Dim fsKokyaku1 As New IO.MemoryStream(IO.File.ReadAllBytes(strImage1))
                         PicImage.Image = System.Drawing.Image.FromStream(fsKokyaku1)
                         fsKokyaku1 = Nothing
                         mblnImage_Get = True
                     ElseIf System.IO.File.Exists(strImage2) Then
-                        Dim fsKokyaku2 As New IO.FileStream(strImage2, IO.FileMode.Open, IO.FileAccess.Read)
+                        Dim fsKokyaku2 As New IO.MemoryStream(IO.File.ReadAllBytes(strImage2))
                         PicImage.Image = System.Drawing.Image.FromStream(fsKokyaku2)
                         fsKokyaku2 = Nothing
                         mblnImage_Get = True
                     ElseIf System.IO.File.Exists(strNONImage) Then
-                        Dim fsKokyaku As New IO.FileStream(strNONImage, IO.FileMode.Open, IO.FileAccess.Read)
+                        Dim fsKokyaku As New IO.MemoryStream(IO.File.ReadAllBytes(strNONImage))
                         PicImage.Image = System.Drawing.Image.FromStream(fsKokyaku)
                         fsKokyaku = Nothing
                     Else
@@ -663,7 +666,8 @@ Tanto_Skip:
         strSQL = ""
 
         ' The update, the change history and the send-file record all run on this one transaction
-        ' through gobjSyohn.mtrnOracle. Commit happens only when all three succeed.
+        ' through gobjSyohn.mtrnOracle. Commit happens only when all three succeed; a False or an
+        ' exception from any of them rolls it back.
         gtrnOracle = gobjCommDB.mcnnMate.BeginTransaction
 
         gobjSyohn.mtrnOracle = gtrnOracle
@@ -673,43 +677,47 @@ Tanto_Skip:
             .mcntFPstrMsg = " データ登録 実行中・・・"
             .cntsubFP_Disp(5)
         End With
-        With gobjSyohn
-            .mintKaisya = gintIni会社
-            .mintTenpo = intTenpo
-            .mlngCd = CLng(Me.txt商品.Text)
-            .mintTenpo_S = intTenpo
+        Try
+            With gobjSyohn
+                .mintKaisya = gintIni会社
+                .mintTenpo = intTenpo
+                .mlngCd = CLng(Me.txt商品.Text)
+                .mintTenpo_S = intTenpo
 
-            .mudtSYOHN(0).mintKAISYA = gintIni会社
-            .mudtSYOHN(0).mintTENPO = intTenpo
-            .mudtSYOHN(0).mlngCD = CLng(Me.txt商品.Text)
+                .mudtSYOHN(0).mintKAISYA = gintIni会社
+                .mudtSYOHN(0).mintTENPO = intTenpo
+                .mudtSYOHN(0).mlngCD = CLng(Me.txt商品.Text)
 
-            ' Slashes are stripped so a "yyyy/MM/dd" entry becomes a yyyyMMdd integer. A blank box
-            ' gives 0, which clears the deletion date.
-            .mudtSYOHN(0).mintDELDATE = Val(Trim(Me.txt削除日.Text).Replace("/", ""))
+                ' Slashes are stripped so a "yyyy/MM/dd" entry becomes a yyyyMMdd integer. A blank box
+                ' gives 0, which clears the deletion date.
+                .mudtSYOHN(0).mintDELDATE = Val(Trim(Me.txt削除日.Text).Replace("/", ""))
 
-            Call .subSYOHN_UpDate_SQL(strSQL)
+                Call .subSYOHN_UpDate_SQL(strSQL)
 
-            ' Order matters: the master row is written first, then the history with the mode set
-            ' below, then the send-file record. A False from any step skips the later ones.
-            If .FncSQL_write_Exec_No(strSQL) Then
-                '削除履歴
-                If Val(Trim(Me.txt削除日.Text)) = 0 Then
-                    .mintSyohnPR_Mode = 2
-                Else
-                    .mintSyohnPR_Mode = 4
-                End If
-                If .Fnc商品変更履歴_処理(0) = True Then
-                    If .Fnc送信商品ファイル処理(1) = True Then
+                ' Order matters: the master row is written first, then the history with the mode set
+                ' below, then the send-file record. A False from any step skips the later ones.
+                If .FncSQL_write_Exec_No(strSQL) Then
+                    '削除履歴
+                    If Val(Trim(Me.txt削除日.Text)) = 0 Then
+                        .mintSyohnPR_Mode = 2
+                    Else
+                        .mintSyohnPR_Mode = 4
+                    End If
+                    If .Fnc商品変更履歴_処理(0) = True Then
+                        If .Fnc送信商品ファイル処理(1) = True Then
+                        Else
+                            blnFlag = False
+                        End If
                     Else
                         blnFlag = False
                     End If
                 Else
                     blnFlag = False
                 End If
-            Else
-                blnFlag = False
-            End If
-        End With
+            End With
+        Catch ex As Exception
+            blnFlag = False
+        End Try
 
         '-----------------------------------------------------------------------
         If blnFlag Then
@@ -732,6 +740,7 @@ Tanto_Skip:
             Call SubLOG_WRITE(gobjSyohn.mudtSYOHN(0).mintTENPO, gobjSyohn.mudtSYOHN(0).mlngCD)
             CntFP.cntsubFP_Disp(5)
         Else
+            gtrnOracle.Rollback()
             '-----------------------------------------------------------------------
             gobjCommDB.FncGET_MSG(103, 110)
             CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & _
@@ -743,6 +752,7 @@ Tanto_Skip:
 
             CntFP.cntsubFP_Disp(5)
         End If
+        gtrnOracle.Dispose()
         Return blnFlag
     End Function
 

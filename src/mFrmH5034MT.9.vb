@@ -136,7 +136,7 @@ Partial Public Class mFrmH5034MT
                                 txt商品.Top = .mintLine
                                 lbl商品.Left = .mintPos1
                                 txt商品.Left = .mintPos2
-                                lbl商品.TabIndex = .mintIndex
+                                txt商品.TabIndex = .mintIndex
                                 txt商品.TabStop = IIf(.mintTabStop = 0, False, True)
                                 txt商品.Tag = .mintTag
                                 mbln有効(intFor) = True

@@ -62,6 +62,10 @@ Namespace Oracle.DataAccess.Client
         Public Sub Rollback()
             Transaction.Rollback()
         End Sub
+
+        Public Sub Dispose()
+            Transaction.Dispose()
+        End Sub
     End Class
 
 End Namespace

@@ -221,13 +221,12 @@ Namespace clsSYOHN
                               {mintKaisya, mintTenpo_S, mlngCd, intKubun})
         End Function
 
-        ''' <summary>Runs one statement in mtrnOracle; on failure rolls it back and returns False.</summary>
+        ''' <summary>Runs one statement in mtrnOracle; False when it fails, the transaction being the caller's to end.</summary>
         Private Function fncExecute(ByVal strSQL As String, ByVal objValues() As Object) As Boolean
             Try
                 mcnnMate.Execute(mtrnOracle, strSQL, objValues)
                 Return True
             Catch ex As Exception
-                mtrnOracle.Rollback()
                 Return False
             End Try
         End Function

@@ -58,22 +58,28 @@ Public Class Rules
     End Sub
 
     <Test>
-    Public Sub Start_StopsWithoutSettingsDatabaseOrScreenDefinition()
-        Dim lstMessages As New List(Of String)
+    Public Sub Start_EndsWhenSettingsDatabaseOrSetupFailAndSaysWhenTheDefinitionFails()
+        Dim lstSeen As New List(Of String)
+        Dim StartAndLook As Action = Sub()
+                                         Start()
+                                         lstSeen.AddRange(Messages.Select(Function(m) m.Split(CChar(vbLf))(0).TrimEnd() & If(Frm.IsDisposed, " (closed)", "")))
+                                         Finish()
+                                     End Sub
         File.Delete(SettingsFile)
-        Start()
-        lstMessages.AddRange(Messages)
-        Finish()
+        StartAndLook()
         Reset("Xmlオラクル", "Host=localhost;Port=1;Database=none;Username=none;Password=none;Timeout=2")
-        Start()
-        lstMessages.AddRange(Messages)
-        Finish()
+        StartAndLook()
+        Reset("Xml端末Level", "x")
+        StartAndLook()
+        Reset("Xml処理店舗", "1")
+        Sql("DROP TABLE tenpo")
+        StartAndLook()
         Reset()
         File.WriteAllText(DefinitionFile, "<XmlData><Xml会社>x</Xml会社></XmlData>")
-        Start()
-        lstMessages.AddRange(Messages)
-        Assert.That(lstMessages, [Is].EqualTo({"プログラム開始できませんでした。強制終了します。", "データベースに接続できませんでした。強制終了します。",
-                                             "画面定義ファイルを読み込めませんでした。"}))
+        StartAndLook()
+        Assert.That(lstSeen, [Is].EqualTo({"プログラム開始できませんでした。強制終了します。 (closed)", "データベースに接続できませんでした。強制終了します。 (closed)",
+                                         "プログラム開始できませんでした。強制終了します。 (closed)", "プログラム開始できませんでした。強制終了します。 (closed)",
+                                         "画面定義ファイルを読み込めませんでした。"}))
     End Sub
 
     <Test>
