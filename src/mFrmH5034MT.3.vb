@@ -39,20 +39,23 @@ Partial Class mFrmH5034MT
     Private Sub mFrmH5034MT_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' An exception in any step ends the handler silently, and every later step is skipped,
         ' leaving those globals set. The staff number is padded to five digits, e.g. 42 becomes
-        ' "00042".
+        ' "00042". Only a start that read all its settings writes them back, so a failed start
+        ' leaves the settings file as it was.
         Try
-            '---------------------------------------------------------------------------------
-            ' 初期設定情報を設定する
-            '---------------------------------------------------------------------------------
-            gobjCommDB.Xml初期設定.Xml担当者 = glngIni担当者.ToString("00000")
-            ' Format "0" writes the level with no padding, e.g. 3 becomes "3".
-            gobjCommDB.Xml初期設定.Xml担当Level = gintIni担当Level.ToString("0")
-            gobjCommDB.Xml初期設定.XmlCSV_WRITE_PATHLast = gstrIniCSV_WRITE_PATHLast
+            If mblnIni_Get Then
+                '---------------------------------------------------------------------------------
+                ' 初期設定情報を設定する
+                '---------------------------------------------------------------------------------
+                gobjCommDB.Xml初期設定.Xml担当者 = glngIni担当者.ToString("00000")
+                ' Format "0" writes the level with no padding, e.g. 3 becomes "3".
+                gobjCommDB.Xml初期設定.Xml担当Level = gintIni担当Level.ToString("0")
+                gobjCommDB.Xml初期設定.XmlCSV_WRITE_PATHLast = gstrIniCSV_WRITE_PATHLast
 
-            '---------------------------------------------------------------------------------
-            ' グローバル変数にNothingを設定してリソースを開放する
-            '---------------------------------------------------------------------------------
-            gobjCommDB.psb共通終了()
+                '---------------------------------------------------------------------------------
+                ' グローバル変数にNothingを設定してリソースを開放する
+                '---------------------------------------------------------------------------------
+                gobjCommDB.psb共通終了()
+            End If
             ' The connection is closed through gobjCommDB, so this must come before gobjCommDB is
             ' set to Nothing.
             gobjCommDB.mcnnMate.Close()

@@ -106,6 +106,7 @@ Partial Public Class mFrmH5034MT
             gintIni検索 = CInt(gobjCommDB.Xml初期設定.Xml検索)
             gintIni処理店舗 = CInt(gobjCommDB.Xml初期設定.Xml処理店舗)
             gintIniMATE = CInt(gobjCommDB.Xml初期設定.XmlMATE)
+            mblnIni_Get = True
 
             With gobjSyohn
                 .mblnSYOHN_Hukin_Chk = .FncSYOHN_HUKIN_Chk()

@@ -95,6 +95,7 @@ Partial Public Class mFrmH5034MT
     Private mintMode As Integer                              '画面起動モード
     Private mstrXml画面定義_File As String                   '画面定義情報（XMLファイル）
     Private mblnChk_Cancel As Boolean                        'チェックステータス
+    Private mblnIni_Get As Boolean                           'INI 初期設定を読込済み
     '商品マスタデータ
     Private mTranOracle As Oracle.DataAccess.Client.OracleTransaction
     ''' <summary>

@@ -62,8 +62,9 @@ Public Class Rules
         Dim lstSeen As New List(Of String)
         Dim StartAndLook As Action = Sub()
                                          Start()
-                                         lstSeen.AddRange(Messages.Select(Function(m) m.Split(CChar(vbLf))(0).TrimEnd() & If(Frm.IsDisposed, " (closed)", "")))
+                                         Dim strSeen As String = String.Join(" / ", Messages.Select(Function(m) m.Split(CChar(vbLf))(0).TrimEnd())) & If(Frm.IsDisposed, " (closed)", "")
                                          Finish()
+                                         lstSeen.Add(strSeen & If(File.Exists(SettingsFile), " 担当Level " & Xml.Linq.XElement.Load(SettingsFile).Element("Xml担当Level").Value, ""))
                                      End Sub
         File.Delete(SettingsFile)
         StartAndLook()
@@ -77,9 +78,9 @@ Public Class Rules
         Reset()
         File.WriteAllText(DefinitionFile, "<XmlData><Xml会社>x</Xml会社></XmlData>")
         StartAndLook()
-        Assert.That(lstSeen, [Is].EqualTo({"プログラム開始できませんでした。強制終了します。 (closed)", "データベースに接続できませんでした。強制終了します。 (closed)",
-                                         "プログラム開始できませんでした。強制終了します。 (closed)", "プログラム開始できませんでした。強制終了します。 (closed)",
-                                         "画面定義ファイルを読み込めませんでした。"}))
+        Assert.That(lstSeen, [Is].EqualTo({"プログラム開始できませんでした。強制終了します。 (closed)", "データベースに接続できませんでした。強制終了します。 (closed) 担当Level 1",
+                                         "プログラム開始できませんでした。強制終了します。 (closed) 担当Level 1", "プログラム開始できませんでした。強制終了します。 (closed) 担当Level 1",
+                                         "画面定義ファイルを読み込めませんでした。 担当Level 1"}))
     End Sub
 
     <Test>
