@@ -47,7 +47,7 @@ Partial Public Class mFrmH5034MT
             '処理
             Me.CntFP.mcntFPintF_FUNC(20) = False
             '取消前へ
-            Me.CntFP.mcntFPintF_FUNC(C_LineInterval) = False
+            Me.CntFP.mcntFPintF_FUNC(22) = False
             '行挿入(func23)
             Me.CntFP.mcntFPintF_FUNC(23) = False
             '行削除

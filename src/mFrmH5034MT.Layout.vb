@@ -561,7 +561,7 @@ Partial Public Class mFrmH5034MT
                         lblミックスマッチ.Visible = False    'ラベルミックスマッチ
                         txtミックスマッチ.Visible = False   'テキストミックスマッチ
                         lblミックスマッチ名.Visible = False   'ラベルミックスマッチ名
-                        gobjSyohn.mbln有効(C_LineInterval) = False
+                        gobjSyohn.mbln有効(22) = False
                         mbln有効(intFor) = False
                         If .mintLevel > 0 Then
                             If .mintLevel >= gintIni端末Level Or .mintLevel >= gintIni担当Level Then

@@ -571,12 +571,11 @@ Partial Public Class mFrmH5034MT
         End If
 
         '2017/11/10 設定できる項目を追加
-        '【変換】 売上値増
+        '【変換】 売上値引
         '2018/01/05 項目を追加
         If mXml画面定義.Xml売上値引 IsNot Nothing Then
             strScreenParam = Split(mXml画面定義.Xml売上値引, ",")
-            ' The names differ here too: Xml売上値引 fills the 売上値増 entry.
-            Call sub各項目定義変換処理(strScreenParam, intIdx.売上値増)
+            Call sub各項目定義変換処理(strScreenParam, intIdx.売上値引)
         End If
         'V4.0.0.0-40
         '【変換】 最小発注
