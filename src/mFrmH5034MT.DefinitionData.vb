@@ -138,7 +138,6 @@ Partial Public Class mFrmH5034MT
 
         Dim intCnt As Integer
         Dim i As Integer
-        Dim lngRet As Integer
 
         With gobj店舗選択
             i = 0
@@ -161,8 +160,7 @@ Partial Public Class mFrmH5034MT
         Else
             lblCopyTenpo.Text = "対象は設定店舗＋ " & Format(i, "#0") & " 店舗です。"
         End If
-        lngRet = i
-        Return lngRet
+        Return i
 
     End Function
 

@@ -374,14 +374,11 @@ Partial Public Class mFrmH5034MT
         txt売価計.Text = "0"
 
         'グローバル配列再定義
-        Dim objRowcount As GrapeCity.Win.MultiRow.GcMultiRow
-
-        objRowcount = Mrsセット物一覧
         ' Starts glngSetJan as an empty array, then grows it by one slot per grid row. It collects
         ' the code of every row, including rows marked for deletion and the trailing blank row.
         ' CLng of an empty cell gives 0, so the blank row adds a 0.
         ReDim glngSetJan(-1)
-        For intCnt = 0 To objRowcount.RowCount - 1
+        For intCnt = 0 To Mrsセット物一覧.RowCount - 1
             '要素数を１つ増やす
             ReDim Preserve glngSetJan(intCnt)
             'JANを詰めていく
@@ -396,8 +393,6 @@ Partial Public Class mFrmH5034MT
                 dec売価計 = dec売価計 + (CDec(Mrsセット物一覧(intCnt, "売単価").Value) * CDec(Mrsセット物一覧(intCnt, "数量").Value))
             End If
         Next
-
-        objRowcount = Nothing
 
         txt数量計.Text = Format(dec数量計, "#,##0")
         txt原価計.Text = Format(dec原価計, "\\#,##0.00")

@@ -64,12 +64,9 @@ Partial Public Class mFrmH5034MT
     Private mintSSTabセット物 As Integer = 0
 
     ''' <summary>
-    ''' Each component must stay within 0–255, or Color.FromArgb throws. The Byte then Integer casts
-    ''' leave in-range values unchanged.
+    ''' Each component must stay within 0–255, or Color.FromArgb throws.
     ''' </summary>
-    Private mcolName As Color = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), _
-                                                              CType(CType(192, Byte), Integer), _
-                                                              CType(CType(255, Byte), Integer))
+    Private mcolName As Color = System.Drawing.Color.FromArgb(192, 192, 255)
 
     Private mobjTax As cls共通.mclsTAX = New cls共通.mclsTAX()
 

@@ -98,29 +98,29 @@ Partial Public Class mFrmH5034MT
             .mlngCD = CType(txt商品.Text, Long)
 
             'サブが有効な場合のみ
-            If mbln有効(7) = True Then .mlngSCD = Val(CType(txtサブ商品.Text, String))
-            If mbln有効(8) = True Then .mstrNM = Trim(CType(txt商品名.Text, String))
-            If mbln有効(9) = True Then .mstrKANA = Trim(CType(txtカナ.Text, String))
-            If mbln有効(10) = True Then .mstrKIKAKU = Trim(CType(txt規格.Text, String))
-            If mbln有効(11) = True Then .mintCLASS = Val(CType(txtクラス.Text, String))
-            If mbln有効(12) = True Then .mintBUMON = Val(CType(txt部門.Text, String))
-            If mbln有効(13) = True Then .mintMAKER = Val(CType(txtメーカー.Text, String))
+            If mbln有効(7) = True Then .mlngSCD = Val(txtサブ商品.Text)
+            If mbln有効(8) = True Then .mstrNM = Trim(txt商品名.Text)
+            If mbln有効(9) = True Then .mstrKANA = Trim(txtカナ.Text)
+            If mbln有効(10) = True Then .mstrKIKAKU = Trim(txt規格.Text)
+            If mbln有効(11) = True Then .mintCLASS = Val(txtクラス.Text)
+            If mbln有効(12) = True Then .mintBUMON = Val(txt部門.Text)
+            If mbln有効(13) = True Then .mintMAKER = Val(txtメーカー.Text)
             If mbln有効(14) = True Then .mdecTEIKA = CType(txt定価.Text, Decimal)
             If mbln有効(15) = True Then .mdecIDKIN = CType(txt移動平均原価.Text, Decimal)
-            If mbln有効(16) = True Then .mintURITAX = Val(CType(txt税区分売上.Text, String))
-            If mbln有効(17) = True Then .mintSIRTAX = Val(CType(txt税区分仕入.Text, String))
-            If mbln有効(18) = True Then .mintITAK = Val(CType(txt委託区分.Text, String))
-            If mbln有効(19) = True Then .mintSETKUB = Val(CType(txtセット物区分.Text, String))
-            If mbln有効(20) = True Then .mintMIX = Val(CType(txtミックスマッチ.Text, String))
-            If mbln有効(21) = True Then .mintTANABAN = Val(CType(txt棚番号.Text, String))
-            If mbln有効(22) = True Then .mintSYUKYU = Val(CType(txt酒級.Text, String))
-            If mbln有効(23) = True Then .mdecDOSUU = Val(CType(txt度数.Text, String))
-            If mbln有効(24) = True Then .mdecYOURYOU = Val(CType(txt容量.Text, String))
-            If mbln有効(25) = True Then .mdecIRISUU = Val(CType(txt入り数.Text, String))
-            If mbln有効(26) = True Then .mintTANI = Val(CType(txt単位.Text, String))
-            If mbln有効(27) = True Then .mlngTANTO = Val(CType(txt担当者.Text, String))
-            If mbln有効(28) = True Then .mintREPOT = Val(CType(txtレポート.Text, String))
-            If mbln有効(29) = True Then .mintSIIRE = Val(CType(txt仕入先1.Text, String))
+            If mbln有効(16) = True Then .mintURITAX = Val(txt税区分売上.Text)
+            If mbln有効(17) = True Then .mintSIRTAX = Val(txt税区分仕入.Text)
+            If mbln有効(18) = True Then .mintITAK = Val(txt委託区分.Text)
+            If mbln有効(19) = True Then .mintSETKUB = Val(txtセット物区分.Text)
+            If mbln有効(20) = True Then .mintMIX = Val(txtミックスマッチ.Text)
+            If mbln有効(21) = True Then .mintTANABAN = Val(txt棚番号.Text)
+            If mbln有効(22) = True Then .mintSYUKYU = Val(txt酒級.Text)
+            If mbln有効(23) = True Then .mdecDOSUU = Val(txt度数.Text)
+            If mbln有効(24) = True Then .mdecYOURYOU = Val(txt容量.Text)
+            If mbln有効(25) = True Then .mdecIRISUU = Val(txt入り数.Text)
+            If mbln有効(26) = True Then .mintTANI = Val(txt単位.Text)
+            If mbln有効(27) = True Then .mlngTANTO = Val(txt担当者.Text)
+            If mbln有効(28) = True Then .mintREPOT = Val(txtレポート.Text)
+            If mbln有効(29) = True Then .mintSIIRE = Val(txt仕入先1.Text)
             If mbln有効(32) = True Then .mdecUKINS = CType(Trim(txt税込売単価1.Text), Decimal)
             If mbln有効(33) = True Then .mdecUKIN = CType(Trim(txt税抜売単価1.Text), Decimal)
             If mbln有効(34) = True Then .mdecDKINS = CType(Trim(txt税込原単価1.Text), Decimal)
@@ -129,46 +129,46 @@ Partial Public Class mFrmH5034MT
             If mbln有効(37) = True Then .mdecTUKIN = CType(Trim(txt税抜特売価.Text), Decimal)
             If mbln有効(38) = True Then .mdecTDKINS = CType(Trim(txt税込特原価.Text), Decimal)
             If mbln有効(39) = True Then .mdecTDKIN = CType(Trim(txt税抜特原価.Text), Decimal)
-            If mbln有効(40) = True Then .mintSIIRE1 = Val(CType(txt仕入先2.Text, String))
+            If mbln有効(40) = True Then .mintSIIRE1 = Val(txt仕入先2.Text)
             If mbln有効(43) = True Then .mdecUKINS1 = CType(Trim(txt税込売単価2.Text), Decimal)
             If mbln有効(44) = True Then .mdecUKIN1 = CType(Trim(txt税抜売単価2.Text), Decimal)
             If mbln有効(45) = True Then .mdecDKINS1 = CType(Trim(txt税込原単価2.Text), Decimal)
             If mbln有効(46) = True Then .mdecDKIN1 = CType(Trim(txt税抜原単価2.Text), Decimal)
-            If mbln有効(47) = True Then .mintSIIRE2 = Val(CType(txt仕入先3.Text, String))
+            If mbln有効(47) = True Then .mintSIIRE2 = Val(txt仕入先3.Text)
             If mbln有効(50) = True Then .mdecUKINS2 = CType(Trim(txt税込売単価3.Text), Decimal)
             If mbln有効(51) = True Then .mdecUKIN2 = CType(Trim(txt税抜売単価3.Text), Decimal)
             If mbln有効(52) = True Then .mdecDKINS2 = CType(Trim(txt税込原単価3.Text), Decimal)
             If mbln有効(53) = True Then .mdecDKIN2 = CType(Trim(txt税抜原単価3.Text), Decimal)
-            If mbln有効(69) = True Then .mstrHINBAN = Trim(CType(txt品番.Text, String)) '#4061
-            If mbln有効(70) = True Then .mstrCOLOR = Trim(CType(txtカラー.Text, String)) '#4061
-            If mbln有効(71) = True Then .mstrSSIZE = Trim(CType(txtサイズ.Text, String)) '#4061
-            If mbln有効(72) = True Then .mintCOLONO = Val(Trim(CType(txtカラー番号.Text, String))) '#4061
-            If mbln有効(73) = True Then .mintSIZENO = Val(Trim(CType(txtサイズ番号.Text, String))) '#4061
-            If mbln有効(74) = True Then .mintKISETU = Val(Trim(CType(txt季節番号.Text, String))) '#4064
+            If mbln有効(69) = True Then .mstrHINBAN = Trim(txt品番.Text) '#4061
+            If mbln有効(70) = True Then .mstrCOLOR = Trim(txtカラー.Text) '#4061
+            If mbln有効(71) = True Then .mstrSSIZE = Trim(txtサイズ.Text) '#4061
+            If mbln有効(72) = True Then .mintCOLONO = Val(Trim(txtカラー番号.Text)) '#4061
+            If mbln有効(73) = True Then .mintSIZENO = Val(Trim(txtサイズ番号.Text)) '#4061
+            If mbln有効(74) = True Then .mintKISETU = Val(Trim(txt季節番号.Text)) '#4064
             If mbln有効(75) = True Then .mintGENKA = CType(txt原価.Text, Integer)
-            If mbln有効(76) = True Then .mintPRES = Val(Trim(CType(txtプレス検品金額.Text, String))) '#4064
-            If mbln有効(77) = True Then .mintNKUBN1 = Val(CType(txt値引対象１.Text, String))
-            If mbln有効(78) = True Then .mintNKUBN2 = Val(CType(txt値引対象２.Text, String))
-            If mbln有効(79) = True Then .mintPBAISU = Val(CType(txtポイント倍数.Text, String))
-            If mbln有効(80) = True Then .mintKIKAKCD1 = Val(Trim(CType(txt企画コード1.Text, String))) '#4071
-            If mbln有効(81) = True Then .mintKIKAKCD2 = Val(Trim(CType(txt企画コード2.Text, String))) '#4071
-            If mbln有効(82) = True Then .mintKIKAKCD3 = Val(Trim(CType(txt企画コード3.Text, String))) '#4071
-            If mbln有効(83) = True Then .mintKIKAKCD4 = Val(Trim(CType(txt企画コード4.Text, String))) '#4071
-            If mbln有効(84) = True Then .mintKIKAKCD5 = Val(Trim(CType(txt企画コード5.Text, String))) '#4071
-            If mbln有効(85) = True Then .mintKIKAKCD6 = Val(Trim(CType(txt企画コード6.Text, String))) '#4071
+            If mbln有効(76) = True Then .mintPRES = Val(Trim(txtプレス検品金額.Text)) '#4064
+            If mbln有効(77) = True Then .mintNKUBN1 = Val(txt値引対象１.Text)
+            If mbln有効(78) = True Then .mintNKUBN2 = Val(txt値引対象２.Text)
+            If mbln有効(79) = True Then .mintPBAISU = Val(txtポイント倍数.Text)
+            If mbln有効(80) = True Then .mintKIKAKCD1 = Val(Trim(txt企画コード1.Text)) '#4071
+            If mbln有効(81) = True Then .mintKIKAKCD2 = Val(Trim(txt企画コード2.Text)) '#4071
+            If mbln有効(82) = True Then .mintKIKAKCD3 = Val(Trim(txt企画コード3.Text)) '#4071
+            If mbln有効(83) = True Then .mintKIKAKCD4 = Val(Trim(txt企画コード4.Text)) '#4071
+            If mbln有効(84) = True Then .mintKIKAKCD5 = Val(Trim(txt企画コード5.Text)) '#4071
+            If mbln有効(85) = True Then .mintKIKAKCD6 = Val(Trim(txt企画コード6.Text)) '#4071
 
             If mbln有効(86) = True Then .mdecKUKIN1 = CType(txt顧客販売単価1.Text, Decimal)
             If mbln有効(87) = True Then .mdecKUKIN2 = CType(txt顧客販売単価2.Text, Decimal)
             If mbln有効(88) = True Then .mdecKUKIN3 = CType(txt顧客販売単価3.Text, Decimal)
-            If mbln有効(89) = True Then .mintHINKUBN1 = Val(Trim(CType(txt品番区分1.Text, String)))
-            If mbln有効(90) = True Then .mintHINKUBN2 = Val(Trim(CType(txt品番区分2.Text, String)))
-            If mbln有効(91) = True Then .mstrOPEN1 = Trim(CType(txtOpen1.Text, String))
+            If mbln有効(89) = True Then .mintHINKUBN1 = Val(Trim(txt品番区分1.Text))
+            If mbln有効(90) = True Then .mintHINKUBN2 = Val(Trim(txt品番区分2.Text))
+            If mbln有効(91) = True Then .mstrOPEN1 = Trim(txtOpen1.Text)
             ' The slashes are removed so that "yyyy/mm/dd" is stored as "yyyymmdd", then converted
             ' implicitly to the numeric field.
-            If mbln有効(92) = True Then .mintSSDATE = Replace(Trim(CType(txt最初仕入.Text, String)), "/", "")
-            If mbln有効(93) = True Then .mintESDATE = Replace(Trim(CType(txt最終仕入.Text, String)), "/", "")
+            If mbln有効(92) = True Then .mintSSDATE = Replace(Trim(txt最初仕入.Text), "/", "")
+            If mbln有効(93) = True Then .mintESDATE = Replace(Trim(txt最終仕入.Text), "/", "")
             If mbln有効(94) = True Then .mintKINKYU = CType(txt緊急登録.Text, Integer)
-            If mbln有効(96) = True Then .mintKDATE = Replace(Trim(CType(txt決済日付.Text, String)), "/", "")
+            If mbln有効(96) = True Then .mintKDATE = Replace(Trim(txt決済日付.Text), "/", "")
             If mbln有効(97) = True Then .mdecHUkin1 = CType(txt顧客売価1.Text, Decimal)
             ' Indexes 107–116 are the S counterparts of 97–106 and are interleaved by price
             ' number.
@@ -191,9 +191,9 @@ Partial Public Class mFrmH5034MT
             If mbln有効(115) = True Then .mdecHUkin9S = CType(txt顧客売価9S.Text, Decimal)
             If mbln有効(106) = True Then .mdecHUkin10 = CType(txt顧客売価10.Text, Decimal)
             If mbln有効(116) = True Then .mdecHUkin10S = CType(txt顧客売価10S.Text, Decimal)
-            If mbln有効(117) = True Then .mintHTDATE = Replace(Trim(CType(txt発売日.Text, String)), "/", "")
-            If mbln有効(118) = True Then .mintSMDATE = Replace(Trim(CType(txt締切日.Text, String)), "/", "")
-            If mbln有効(120) = True Then .mstrMEMO = Trim(CType(txtメモ.Text, String))
+            If mbln有効(117) = True Then .mintHTDATE = Replace(Trim(txt発売日.Text), "/", "")
+            If mbln有効(118) = True Then .mintSMDATE = Replace(Trim(txt締切日.Text), "/", "")
+            If mbln有効(120) = True Then .mstrMEMO = Trim(txtメモ.Text)
             If mbln有効(121) = True Then .mintNBRitu = CType(txt売上値引.Text, Integer)
 
             If mbln有効(122) = True Then .mintHMINSUU = CType(txt最小発注.Text, Integer)
