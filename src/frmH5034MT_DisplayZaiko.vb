@@ -23,7 +23,7 @@ Public Class frmH5034MT_DisplayZaiko
             CntFP.mcntFP_Init()
 
             ' ヘッダー初期処理
-            CntHP.mcntHP_NAME(0) = "商品画像"
+            CntHP.mcntHP_NAME(HpAction.SCREEN_TITLE) = "商品画像"
             CntHP.mcntHP_Disp()
             ' ファンクションパネル初期処理
             CntFP.mcntFPintF_FUNC(0) = True ' 機能有効
@@ -33,7 +33,7 @@ Public Class frmH5034MT_DisplayZaiko
             CntFP.mcntFPcolBColor(1) = System.Drawing.Color.LightCoral ' BackColor
             CntFP.mcntFPcolFColor(1) = System.Drawing.Color.Black ' ForeColor
             ' Func1の表示をDisableにする場合して下さい
-            CntFP.cntsubFP_Disp(1)
+            CntFP.cntsubFP_Disp(FpAction.FKEY)
             '-------------------------
             pbSyohn.SizeMode = PictureBoxSizeMode.Zoom
             ' An empty path leaves the picture box without an image. Zoom keeps the aspect ratio

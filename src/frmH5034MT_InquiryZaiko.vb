@@ -12,7 +12,7 @@ Public Class frmH5034MT_InquiryZaiko
             CntFP.mcntFP_Init()
 
             ' ヘッダー初期処理
-            CntHP.mcntHP_NAME(0) = "在庫照会"
+            CntHP.mcntHP_NAME(HpAction.SCREEN_TITLE) = "在庫照会"
             CntHP.mcntHP_Disp()
             ' ファンクションパネル初期処理
             CntFP.mcntFPintF_FUNC(0) = True ' 機能有効
@@ -22,7 +22,7 @@ Public Class frmH5034MT_InquiryZaiko
             CntFP.mcntFPcolBColor(1) = System.Drawing.Color.LightCoral ' BackColor
             CntFP.mcntFPcolFColor(1) = System.Drawing.Color.Black ' ForeColor
             ' Func1の表示をDisableにする場合して下さい
-            CntFP.cntsubFP_Disp(1)
+            CntFP.cntsubFP_Disp(FpAction.FKEY)
             ' The label is hidden in the designer and only shown once setup reaches this point.
             lbl在庫数.Visible = True
             ' 在庫テーブル用データテーブル

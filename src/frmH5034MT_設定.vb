@@ -9,7 +9,7 @@ Public Class frmH5034MT_設定
             Me.CntHP.mcntHP_Init()
             Me.CntFP.mcntFP_Init()
 
-            Me.CntHP.mcntHP_NAME(0) = "商品閲覧設定"
+            Me.CntHP.mcntHP_NAME(HpAction.SCREEN_TITLE) = "商品閲覧設定"
             Call Me.CntHP.mcntHP_Disp()
 
             Me.CntFP.mcntFPintF_FUNC(0) = True
@@ -32,7 +32,7 @@ Public Class frmH5034MT_設定
             Me.CntFP.mcntFPcolBColor(12) = System.Drawing.Color.WhiteSmoke
             Me.CntFP.mcntFPcolFColor(12) = System.Drawing.Color.DarkGreen
 
-            Call Me.CntFP.cntsubFP_Disp(1)
+            Call Me.CntFP.cntsubFP_Disp(FpAction.FKEY)
 
             ' The prompt runs only after the header and key panel are drawn, so on a mismatch the
             ' form closes with them already on screen.

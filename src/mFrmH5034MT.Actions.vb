@@ -48,13 +48,13 @@ Partial Public Class mFrmH5034MT
             intHome = mudt項目Data(intTag).mintHome
 
             ' Lookups are suppressed on tab index 2.
-            If Me.Tab商品.SelectedIndex = 2 Then
+            If Me.Tab商品.SelectedIndex = TabKind.SETMF Then
                 Exit Sub
             End If
 
             ' Home code 10 opens product selection. Any other code is passed to the generic master
             ' lookup as the master kind, where 3 returns a store and 10 a product code.
-            If intHome = 10 Then
+            If intHome = C_SYOHN Then
                 Dim objSyohin_select As New frmSYOHN_SELECT.mFrmSYOHN_SELECT
                 With objSyohin_select
                     .mintInKaisya = gintIni会社
@@ -120,10 +120,10 @@ Partial Public Class mFrmH5034MT
                                 '変更前後比較処理
                                 CntFP.mcntFPintF_FUNC(7) = True  '[F7]比較（有効）
                                 CntFP.mcntFPstrMsg = ""
-                                CntFP.cntsubFP_Disp(5)
+                                CntFP.cntsubFP_Disp(FpAction.MESSAGE)
                             End If
                             CntFP.mcntFPintF_FUNC(12) = True   '[F12]照会（有効）
-                            CntFP.cntsubFP_Disp(1)
+                            CntFP.cntsubFP_Disp(FpAction.FKEY)
                         Else
                             MsgBox("対象データがありません。", , "エラー")
                             Call subInitializationScreen(0)
@@ -169,11 +169,11 @@ Partial Public Class mFrmH5034MT
 
                     If .mblnOutFlag Then
                         Select Case .mintInMaster
-                            Case 3
+                            Case C_TENPO
                                 Me.txt店舗.Text = Format(.mlngOutCD, "#0")
                                 Me.lbl店舗名.Text = fncGetTenpoName(.mlngOutCD)
                                 Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
-                            Case 10
+                            Case C_SYOHN
                                 Me.txt商品.Text = Format(.mlngOutCD, "#############0")
                                 CntFP.Focus()
                         End Select
@@ -182,7 +182,7 @@ Partial Public Class mFrmH5034MT
                         ' redrawn in mode 1.
                         If intTag = 0 Then
                             '後処理を行ってからPrevioucControlへ返る"
-                            CntFP.cntsubFP_Disp(1)
+                            CntFP.cntsubFP_Disp(FpAction.FKEY)
                         End If
                     End If
                     objSelect = Nothing
@@ -348,7 +348,7 @@ Partial Public Class mFrmH5034MT
 
     Private Sub sub商品画像表示()
         ' The image is shown only when both of these item flags are enabled.
-        If mbln有効(13) AndAlso mbln有効(69) Then
+        If mbln有効(intIdx.メーカー) AndAlso mbln有効(intIdx.品番) Then
             '商品画像表示（保留商品は、表示対象外）
             Dim lngMaker As Integer
             Dim strNONImage As String
@@ -366,11 +366,11 @@ Partial Public Class mFrmH5034MT
 
             ' Images are looked up as <folder>\<maker>\<品番>.jpg, then .bmp, then
             ' <folder>\NON_IMAGE.jpg. For example, maker 12 and 品番 AB1 give <folder>\12\AB1.jpg.
-            strImage1 = Trim(mudt項目Data(119).mstrMemo1) & "\" & _
+            strImage1 = Trim(mudt項目Data(intIdx.画像パス).mstrMemo1) & "\" & _
                     Format(lngMaker, "#0") & "\" & strHin & ".jpg"
-            strImage2 = Trim(mudt項目Data(119).mstrMemo1) & "\" & _
+            strImage2 = Trim(mudt項目Data(intIdx.画像パス).mstrMemo1) & "\" & _
                 Format(lngMaker, "#0") & "\" & strHin & ".bmp"
-            strNONImage = Trim(mudt項目Data(119).mstrMemo1) & "\NON_IMAGE.jpg"
+            strNONImage = Trim(mudt項目Data(intIdx.画像パス).mstrMemo1) & "\NON_IMAGE.jpg"
 
             ' The placeholder image leaves this flag False, so PicImage_Click does not open it in
             ' the zoom form.
@@ -415,7 +415,7 @@ Partial Public Class mFrmH5034MT
         obj画像.ShowDialog()
         obj画像 = Nothing
 
-        Me.CntFP.cntsubFP_Disp(1)
+        Me.CntFP.cntsubFP_Disp(FpAction.FKEY)
 
 
     End Sub
@@ -429,7 +429,7 @@ Partial Public Class mFrmH5034MT
             End If
 
 
-            lngTanto = Me.CntHP.mcntHP_NAME(8)
+            lngTanto = Me.CntHP.mcntHP_NAME(HpAction.TANTO)
             gobjTanto.mintKAISYA = gintIni会社
             gobjTanto.mlngCD = lngTanto
 
@@ -457,7 +457,7 @@ Partial Public Class mFrmH5034MT
                     Call subTANTO_OK(lngTanto)
                 End If
             Else
-                Me.CntHP.mcntHP_NAME(9) = "担当者未登録"
+                Me.CntHP.mcntHP_NAME(HpAction.TANTO_NM) = "担当者未登録"
                 Call subHome_Key_Down(0)
             End If
 
@@ -474,8 +474,8 @@ Tanto_Skip:
     Private Sub subTANTO_OK(ByVal lngTanto As Long)
         Try
             ' The code is shown zero-padded to five digits, so 42 becomes "00042".
-            Me.CntHP.mcntHP_NAME(8) = lngTanto.ToString("00000")
-            Me.CntHP.mcntHP_NAME(9) = gobjTanto.mstrTANTO_Name
+            Me.CntHP.mcntHP_NAME(HpAction.TANTO) = lngTanto.ToString("00000")
+            Me.CntHP.mcntHP_NAME(HpAction.TANTO_NM) = gobjTanto.mstrTANTO_Name
 
             ' These globals set the current staff member and their level for the rest of the
             ' application.
@@ -628,7 +628,7 @@ Tanto_Skip:
                 If Fnc変更処理() Then
                     '初期化処理
                     Call subInitializationScreen(intButtonKubn)
-                    mintMode = 0
+                    mintMode = Mode.フリー
                     Call subSetScreenInfo()
                     Me.txt商品.Focus()
 
@@ -675,7 +675,7 @@ Tanto_Skip:
         '-----------------------------------------------------------------------
         With CntFP
             .mcntFPstrMsg = " データ登録 実行中・・・"
-            .cntsubFP_Disp(5)
+            .cntsubFP_Disp(FpAction.MESSAGE)
         End With
         Try
             With gobjSyohn
@@ -738,7 +738,7 @@ Tanto_Skip:
             '-----------------------------------------------------------------------
 
             Call SubLOG_WRITE(gobjSyohn.mudtSYOHN(0).mintTENPO, gobjSyohn.mudtSYOHN(0).mlngCD)
-            CntFP.cntsubFP_Disp(5)
+            CntFP.cntsubFP_Disp(FpAction.MESSAGE)
         Else
             gtrnOracle.Rollback()
             '-----------------------------------------------------------------------
@@ -750,7 +750,7 @@ Tanto_Skip:
             gobjCommDB.FncGET_MSG(89, 0)
             CntFP.mcntFPstrMsg = CntFP.mcntFPstrMsg & gobjCommDB.mstrMsg_1
 
-            CntFP.cntsubFP_Disp(5)
+            CntFP.cntsubFP_Disp(FpAction.MESSAGE)
         End If
         gtrnOracle.Dispose()
         Return blnFlag

@@ -106,7 +106,7 @@ Partial Public Class mFrmH5034MT
             ' Later input is therefore handled with it False.
             mblnChk_Cancel = True
             'タブの先頭に移動
-            Tab商品.SelectedIndex = 0
+            Tab商品.SelectedIndex = TabKind.MAIN
             mblnChk_Cancel = False
 
             '処理モード
@@ -288,7 +288,7 @@ Partial Public Class mFrmH5034MT
             Me.CntFP.mcntFPintF_FUNC(7) = False
             Me.CntFP.mcntFPintF_FUNC(11) = False
             Me.CntFP.mcntFPintF_FUNC(12) = False
-            Call Me.CntFP.cntsubFP_Disp(1)
+            Call Me.CntFP.cntsubFP_Disp(FpAction.FKEY)
 
         Catch ex As Exception
         End Try
@@ -300,7 +300,7 @@ Partial Public Class mFrmH5034MT
             If e.KeyCode = Keys.ShiftKey Then
                 ' Holding Shift shows display set 2 of the function bar, and releasing it returns
                 ' to set 1.
-                Me.CntFP.cntsubFP_Disp(2)
+                Me.CntFP.cntsubFP_Disp(FpAction.SHIFT_FKEY)
             ElseIf e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then
                 ' The F-key number is the offset from F1 plus one, because Keys.F1 to Keys.F24 are
                 ' consecutive values. For example, F1 gives 1, F3 gives 3 and F24 gives 24.
@@ -337,7 +337,7 @@ Partial Public Class mFrmH5034MT
                 ' Releasing Shift also turns flag 10 off before the redisplay. It stays off until
                 ' the next successful product lookup finds the image file.
                 Me.CntFP.mcntFPintF_FUNC(10) = False
-                Me.CntFP.cntsubFP_Disp(1)
+                Me.CntFP.cntsubFP_Disp(FpAction.FKEY)
             End If
             Exit Sub
         Catch ex As Exception
@@ -349,15 +349,15 @@ Partial Public Class mFrmH5034MT
         Try
             If e Then
                 ' Pressing the mouse on buttons 1, 3, 12 or 13 sets mblnChk_Cancel and turns off
-                ' cntTextBox(2)'s exit check before the click is handled. Releasing the mouse (e
+                ' the store box's exit check before the click is handled. Releasing the mouse (e
                 ' False) restores both.
                 If 1 = intButtonKubn Or 3 = intButtonKubn Or 13 = intButtonKubn Or 12 = intButtonKubn Then
                     mblnChk_Cancel = True
-                    Me.cntTextBox(2).NnsExitCheck = False
+                    Me.cntTextBox(intIdx.店舗).NnsExitCheck = False
                 End If
             Else
                 mblnChk_Cancel = False
-                Me.cntTextBox(2).NnsExitCheck = True
+                Me.cntTextBox(intIdx.店舗).NnsExitCheck = True
             End If
             Exit Sub
         Catch ex As Exception
@@ -378,9 +378,9 @@ Partial Public Class mFrmH5034MT
                     Call subInitializationScreen(e)
                     'メッセージバーに初期表示する文字
                     CntFP.mcntFPstrMsg = ""
-                    Call CntFP.cntsubFP_Disp(5)
+                    Call CntFP.cntsubFP_Disp(FpAction.MESSAGE)
                     'ファンクション設定
-                    mintMode = 0
+                    mintMode = Mode.フリー
                     Call subSetScreenInfo()
                     '店舗コードの制御
                     If gintIni処理店舗 = 0 Or gintIni処理店舗 = 99999 Then
@@ -393,7 +393,7 @@ Partial Public Class mFrmH5034MT
                     End If
                 Case 7
                     '単価利率変更ボタン押下時
-                    mintMode = 2    '処理モード(変更)
+                    mintMode = Mode.変更    '処理モード(変更)
                     Call subSetScreenInfo()
                     ' Only in this mode are the unit price boxes editable. The product box is
                     ' disabled so the product cannot change while prices are edited.
@@ -402,7 +402,7 @@ Partial Public Class mFrmH5034MT
                     txt税込売単価1.Focus()
                     'ボタン選択制御
                     Me.CntFP.mcntFPintF_FUNC(11) = True
-                    Call Me.CntFP.cntsubFP_Disp(1)
+                    Call Me.CntFP.cntsubFP_Disp(FpAction.FKEY)
                     'ヘッダーとの交互処理のため
                     txt税込売単価1.TabStop = True       'フレーム
                     txt税抜売単価1.TabStop = True   'フレーム
@@ -429,7 +429,7 @@ Partial Public Class mFrmH5034MT
                     ' The settings dialog is modal, so the function bar is redrawn only after it
                     ' closes.
                     frmH5034MT_設定Frm = Nothing
-                    CntFP.cntsubFP_Disp(1)
+                    CntFP.cntsubFP_Disp(FpAction.FKEY)
 
             End Select
             e = 0
@@ -443,7 +443,7 @@ Partial Public Class mFrmH5034MT
         Try
             ' mintMode values outside 0 to 4 leave the colors and the mode label unchanged.
             Select Case mintMode
-                Case 0  'フリーモード
+                Case Mode.フリー  'フリーモード
                     Me.BackColor = gcolBフリー
                     tabメイン.BackColor = gcolBフリー
                     tab発注.BackColor = gcolBフリー
@@ -453,7 +453,7 @@ Partial Public Class mFrmH5034MT
                     lbl処理区分.ForeColor = gcolFフリー
                     lbl処理区分.Text = gstrフリー処理
 
-                Case 1  '新規モード
+                Case Mode.新規  '新規モード
                     Me.BackColor = gcolB新規
                     tabメイン.BackColor = gcolB新規
                     tab発注.BackColor = gcolB新規
@@ -463,7 +463,7 @@ Partial Public Class mFrmH5034MT
                     lbl処理区分.ForeColor = gcolF新規
                     lbl処理区分.Text = gstr新規処理
 
-                Case 2  '変更モード
+                Case Mode.変更  '変更モード
                     Me.BackColor = gcolB変更
                     tabメイン.BackColor = gcolB変更
                     tab発注.BackColor = gcolB変更
@@ -475,7 +475,7 @@ Partial Public Class mFrmH5034MT
                     'コメント設定(ファンク制御)
                     Me.CntFP.mcntFPintF_FUNC(11) = False
 
-                Case 3  '削除モード
+                Case Mode.削除  '削除モード
                     Me.BackColor = gcolB削除
                     tabメイン.BackColor = gcolB削除
                     tab発注.BackColor = gcolB削除
@@ -487,7 +487,7 @@ Partial Public Class mFrmH5034MT
                     'コメント設定(ファンク制御)
                     Me.CntFP.mcntFPintF_FUNC(11) = False
 
-                Case 4  '印刷モード
+                Case Mode.出力  '印刷モード
                     Me.BackColor = gcolB印字
                     tabメイン.BackColor = gcolB印字
                     tab発注.BackColor = gcolB印字
@@ -595,21 +595,21 @@ Partial Public Class mFrmH5034MT
                             Me.CntFP.mcntFPintF_FUNC(7) = True
                             'メッセージバーをクリア
                             CntFP.mcntFPstrMsg = ""
-                            Call CntFP.cntsubFP_Disp(5)
+                            Call CntFP.cntsubFP_Disp(FpAction.MESSAGE)
                         End If
 
                         'ファンクション設定
                         Me.CntFP.mcntFPintF_FUNC(12) = True
 
                         'ファンク有無の設定を反映する　'
-                        Call Me.CntFP.cntsubFP_Disp(1)
+                        Call Me.CntFP.cntsubFP_Disp(FpAction.FKEY)
 
                     Else
                         MsgBox("対象データがありません。", MsgBoxStyle.OkOnly, "エラー")
                         ' Passing 0 resets the screen without enabling or focusing the store box,
                         ' so the user stays on the product code.
                         subInitializationScreen(0)
-                        mintMode = 0
+                        mintMode = Mode.フリー
                         Call subSetScreenInfo()
                         Exit Sub
                     End If

@@ -84,7 +84,7 @@ Partial Public Class mFrmH5034MT
 
         With mudt項目Data(0)
             ' Entry 0 is set directly here and is not read from the XML.
-            .mintHome = 14
+            .mintHome = C_TANTO
         End With
 
 

@@ -170,10 +170,10 @@ Partial Public Class mFrmH5034MT
                 If mintSSTabセット物 = 0 Then
                     ' Tab 2 must go before tab 1 for the same reason. The form needs at least five
                     ' tab pages when all three removals happen.
-                    Tab商品.TabPages.RemoveAt(2)
+                    Tab商品.TabPages.RemoveAt(TabKind.SETMF)
                 End If
                 If mintSSTab発注 = 0 Then
-                    Tab商品.TabPages.RemoveAt(1)
+                    Tab商品.TabPages.RemoveAt(TabKind.HACYU)
                 End If
 
             End If
@@ -329,7 +329,7 @@ Partial Public Class mFrmH5034MT
             ' mintMax項目 must not exceed the last filled slot. Slots 0 and 1 are never filled, so
             ' the loop starts at 2.
             For intCnt As Integer = 2 To mintMax項目
-                If intCnt <> 119 Then
+                If intCnt <> intIdx.画像パス Then
                     AddHandler cntTextBox(intCnt).Leave, AddressOf subTextBox_Leave
                     AddHandler cntTextBox(intCnt).GotFocus, AddressOf subTextBox_GotFocus
                     AddHandler cntTextBox(intCnt).MouseClick, AddressOf subTextBox_MouseClick
@@ -414,15 +414,15 @@ Partial Public Class mFrmH5034MT
             CntFP.mcntFP_Init()
 
             With CntHP
-                .mcntHP_NAME(0) = "商品閲覧"
-                .mcntHP_NAME(1) = gstrPGMID
-                .mcntHP_NAME(2) = gstrVER
-                .mcntHP_NAME(3) = "店舗番号:"
-                .mcntHP_NAME(4) = CStr(gintIni店舗)
-                .mcntHP_NAME(5) = "端末番号:"
-                .mcntHP_NAME(6) = CStr(gintIni端末)
-                .mcntHP_NAME(7) = "担当者:"
-                .mcntHP_NAME(8) = CStr(glngIni担当者)
+                .mcntHP_NAME(HpAction.SCREEN_TITLE) = "商品閲覧"
+                .mcntHP_NAME(HpAction.PG_NM) = gstrPGMID
+                .mcntHP_NAME(HpAction.VERSION) = gstrVER
+                .mcntHP_NAME(HpAction.LBL_TENPO) = "店舗番号:"
+                .mcntHP_NAME(HpAction.TENPO) = CStr(gintIni店舗)
+                .mcntHP_NAME(HpAction.LBL_TNMTNO) = "端末番号:"
+                .mcntHP_NAME(HpAction.TNMTNO) = CStr(gintIni端末)
+                .mcntHP_NAME(HpAction.LBL_TANTO) = "担当者:"
+                .mcntHP_NAME(HpAction.TANTO) = CStr(glngIni担当者)
                 .mcntHP_Disp()
             End With
 
@@ -480,11 +480,11 @@ Partial Public Class mFrmH5034MT
                 .mcntFPcolFColor(17) = Color.Black
 
             End With
-            CntFP.cntsubFP_Disp(1)
+            CntFP.cntsubFP_Disp(FpAction.FKEY)
 
 
             '設定
-            mintMode = 0
+            mintMode = Mode.フリー
 
             ' 項目リストを定義
             subSetScreenInfo()          ' 入力項目情報を設定
@@ -499,7 +499,7 @@ Partial Public Class mFrmH5034MT
             ' 2023.07 画面項目のセット処理を追加
             sub画面項目セット処理()
 
-            CntHP.mcntHP_NAME(8) = CStr(glngIni担当者)
+            CntHP.mcntHP_NAME(HpAction.TANTO) = CStr(glngIni担当者)
 
 
             ' The staff lookup runs only for a positive INI staff number. Cancel checking is off
@@ -543,7 +543,7 @@ Partial Public Class mFrmH5034MT
             End If
 
 
-            CntFP.cntsubFP_Disp(5)
+            CntFP.cntsubFP_Disp(FpAction.MESSAGE)
 
             Me.Refresh()
 
