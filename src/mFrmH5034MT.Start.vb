@@ -33,9 +33,9 @@ Partial Public Class mFrmH5034MT
 
             'DBコネクション設定
             gObjBSYOHN.mcnnMate = gobjCommDB.mcnnMate
-            ' Every object gets the shared connection and gobjCommDB before the lookups at 106,
-            ' 123 and 146 use them. gFrmMs_Get gets only the connection, and 店舗選択 takes gobjcommDB
-            ' rather than mobjcommDB.
+            ' Every object gets the shared connection and gobjCommDB before the lookups below use
+            ' them. gFrmMs_Get gets only the connection, and 店舗選択 takes gobjcommDB rather than
+            ' mobjcommDB.
             gobj店舗選択.mcnnMate = gobjCommDB.mcnnMate
             gobjBumon.mcnnMate = gobjCommDB.mcnnMate
             gobjMaker.mcnnMate = gobjCommDB.mcnnMate
@@ -117,7 +117,7 @@ Partial Public Class mFrmH5034MT
 
                 '新規追加時、顧客売価不可ならタブを閉じる
                 If .mblnSYOHN_Hukin_Chk = False Then
-                    ' A value of 0 makes the step at 141 remove the customer price tab.
+                    ' A value of 0 makes the step below remove the customer price tab.
                     mintSSTab顧客売価 = 0
                 End If
 
@@ -516,7 +516,7 @@ Partial Public Class mFrmH5034MT
             FrmKey.Enabled = True
 
 
-            ' In this branch the store box keeps the empty text set at 456.
+            ' In this branch the store box keeps the empty text set above.
             If mintSyohnTenpoLock = 1 Then  'INI処理店舗ロック=1
 
                 txt商品.Enabled = True
